@@ -11,7 +11,7 @@ Imports System.Runtime.InteropServices
 Imports System.Web.Configuration
 Imports System.Security.Principal
 
-Partial Class AppClass1
+Partial Public Class AppClass1
     Inherits System.Web.UI.Page
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
