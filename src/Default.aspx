@@ -16,7 +16,7 @@
 <fb:FooBasicFormContent ID="Popup1_RefreshNow" runat="server"><ContentTemplate><fb:FooBasicPopupWin ID="Popup1" runat="server" /></ContentTemplate></fb:FooBasicFormContent>
 <fb:FooBasicFormContent ID="btnSignout_RefreshNow" runat="server"><ContentTemplate><asp:Button ID="btnSignout" runat="server" Text="Sign out" /></ContentTemplate></fb:FooBasicFormContent>
 <fb:FooBasicFormContent ID="btnSignIn_RefreshNow" runat="server"><ContentTemplate><asp:Button ID="btnSignIn" runat="server" Text="Sign in" /></ContentTemplate></fb:FooBasicFormContent>
-<fb:FooBasicFormContent ID="Label7_RefreshNow" runat="server"><ContentTemplate><asp:Label ID="Label7" runat="server" Text="New here?" /></ContentTemplate></fb:FooBasicFormContent>
+<fb:FooBasicFormContent ID="Label7_RefreshNow" runat="server"><ContentTemplate><asp:Label ID="Label7" runat="server" Text="Back end" /></ContentTemplate></fb:FooBasicFormContent>
 <fb:FooBasicFormContent ID="HyperLink1_RefreshNow" runat="server"><ContentTemplate><asp:LinkButton ID="HyperLink1" runat="server" Text="Create an account" /></ContentTemplate></fb:FooBasicFormContent>
 <fb:FooBasicFormContent ID="Image3_RefreshNow" runat="server"><ContentTemplate><asp:ImageButton ID="Image3" runat="server" ImageUrl="~/blank.gif" AlternateText="" /></ContentTemplate></fb:FooBasicFormContent>
 <fb:FooBasicFormContent ID="btnMemberArea_RefreshNow" runat="server"><ContentTemplate><asp:Button ID="btnMemberArea" runat="server" Text="Member area" /></ContentTemplate></fb:FooBasicFormContent>

@@ -43,6 +43,11 @@ Public Class SiteTests
         Next
     End Function
 
+    Private Async Function ExpectForm(form As String, title As String) As Task
+        Await ExpectShown(form, {"form1", "form2", "form3"}.Where(Function(f) f <> form).ToArray())
+        Await Assertions.Expect(page).ToHaveTitleAsync(title)
+    End Function
+
     Private Async Function ExpectSignedIn(signedIn As Boolean) As Task
         Await Assertions.Expect(Find("Label1")).ToHaveTextAsync(If(signedIn, "Logged in ", "Logged out "))
         Await Assertions.Expect(Find(If(signedIn, "btnSignout", "btnSignIn"))).ToBeVisibleAsync()
@@ -92,8 +97,8 @@ Public Class SiteTests
     <Fact>
     Public Async Function HomePageOpensSignedOut() As Task
         Await ExpectSignedIn(False)
-        Await Assertions.Expect(page).ToHaveTitleAsync("Form1")
-        Await ExpectShown("form1", "form2", "form3", "frmSignin", "frmCreateAccount", "frmMsg")
+        Await ExpectForm("form1", "Form1")
+        Await ExpectShown("form1", "frmSignin", "frmCreateAccount", "frmMsg")
     End Function
 
     <Fact>
@@ -190,8 +195,7 @@ Public Class SiteTests
     Public Async Function MemberAreaShowsForm2() As Task
         Await NewAccount()
         Await Click("btnMemberArea")
-        Await ExpectShown("form2", "form1", "form3")
-        Await Assertions.Expect(page).ToHaveTitleAsync("Welcome!")
+        Await ExpectForm("form2", "Welcome!")
         Await Assertions.Expect(Find("FB_HF_298848272932738")).ToHaveValueAsync("form2")
     End Function
 
@@ -201,12 +205,11 @@ Public Class SiteTests
         Await Click("btnMemberArea")
         Await Click("Button4")
         Await Assertions.Expect(Find("Label3")).ToHaveTextAsync(New Regex("^The time is .*" & Date.Now.Year))
-        Await Assertions.Expect(page).ToHaveTitleAsync("Welcome!")
         Await page.Context.ClearCookiesAsync()
         Await Click("Button4")
         Await Assertions.Expect(Find("Label3")).ToHaveTextAsync("Sorry I cant give the time until you sign in")
         Await ExpectSignedIn(False)
-        Await ExpectShown("form2", "form1", "form3")
+        Await ExpectForm("form2", "Welcome!")
     End Function
 
     <Fact>
@@ -218,25 +221,22 @@ Public Class SiteTests
         Await ExpectShown("form1", "frmMsg")
         Await NewAccount()
         Await page.ClickAsync("text=Members only")
-        Await ExpectShown("form2", "form1", "frmMsg")
-        Await Assertions.Expect(page).ToHaveTitleAsync("Welcome!")
+        Await ExpectForm("form2", "Welcome!")
     End Function
 
     <Fact>
     Public Async Function MenuOpenItemShowsForm3() As Task
         Await page.ClickAsync("text=Open to all")
-        Await ExpectShown("form3", "form1", "form2")
-        Await Assertions.Expect(page).ToHaveTitleAsync("No Authenication Required")
+        Await ExpectForm("form3", "No Authenication Required")
     End Function
 
     <Fact>
     Public Async Function Button5AndReloadShowForm1() As Task
         Await page.ClickAsync("text=Open to all")
         Await Click("Button5")
-        Await ExpectShown("form1", "form3")
-        Await Assertions.Expect(page).ToHaveTitleAsync("Form1")
+        Await ExpectForm("form1", "Form1")
         Await page.ClickAsync("text=Open to all")
         Await page.ReloadAsync()
-        Await ExpectShown("form1", "form3")
+        Await ExpectForm("form1", "Form1")
     End Function
 End Class
