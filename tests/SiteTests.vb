@@ -53,7 +53,13 @@ Public Class SiteTests
         Await Assertions.Expect(Find(If(signedIn, "btnSignout", "btnSignIn"))).ToBeVisibleAsync()
         Await Assertions.Expect(Find(If(signedIn, "btnSignIn", "btnSignout"))).ToHaveCountAsync(0)
         Await Assertions.Expect(Find("HyperLink1")).ToHaveCountAsync(If(signedIn, 0, 1))
-        Await Assertions.Expect(Find("btnMemberArea")).ToBeEnabledAsync(New LocatorAssertionsToBeEnabledOptions With {.Enabled = signedIn})
+        Await ExpectEnabled(signedIn, "btnMemberArea")
+    End Function
+
+    Private Async Function ExpectEnabled(enabled As Boolean, ParamArray ids As String()) As Task
+        For Each id In ids
+            Await Assertions.Expect(Find(id)).ToBeEnabledAsync(New LocatorAssertionsToBeEnabledOptions With {.Enabled = enabled})
+        Next
     End Function
 
     ' Holds the postback of the timer's tick for a second, so that what its click did can be seen.
@@ -113,8 +119,7 @@ Public Class SiteTests
         Await Assertions.Expect(page.Locator("body")).ToHaveCSSAsync("overflow", "hidden")
         Await HoldTick("Timer2")
         Await Click("Button1")
-        Await Assertions.Expect(Find("Button1")).ToBeDisabledAsync()
-        Await Assertions.Expect(Find("Button2")).ToBeDisabledAsync()
+        Await ExpectEnabled(False, "Button1", "Button2")
         Await ExpectSignedIn(True)
     End Function
 
@@ -129,8 +134,7 @@ Public Class SiteTests
             Await FillAccount(check.Item1(0), check.Item1(1))
             Await Click("Button1")
             Await Assertions.Expect(Find("Label14")).ToHaveTextAsync(check.Item2)
-            Await Assertions.Expect(Find("Button1")).ToBeEnabledAsync()
-            Await Assertions.Expect(Find("Button2")).ToBeEnabledAsync()
+            Await ExpectEnabled(True, "Button1", "Button2")
             Await Click("Button2")
         Next
         Await FillAccount(user & "3", "Secret!1", "")
@@ -146,8 +150,7 @@ Public Class SiteTests
         Await SignOut()
         Await SignIn(user, "Wrong!1")
         Await Assertions.Expect(Find("Label4")).ToHaveTextAsync("Access denied. Please make sure you entered the correct user name and password and try again.")
-        Await Assertions.Expect(Find("Button6")).ToBeEnabledAsync()
-        Await Assertions.Expect(Find("Button8")).ToBeEnabledAsync()
+        Await ExpectEnabled(True, "Button6", "Button8")
         Await Click("Button8")
         Await Click("btnSignIn")
         For Each id In {"txtUserID", "txtPassword"}
@@ -162,8 +165,7 @@ Public Class SiteTests
         Await Click("Button8")
         Await HoldTick("Timer1")
         Await SignIn(user, "Secret!1")
-        Await Assertions.Expect(Find("Button6")).ToBeDisabledAsync()
-        Await Assertions.Expect(Find("Button8")).ToBeDisabledAsync()
+        Await ExpectEnabled(False, "Button6", "Button8")
         Await ExpectSignedIn(True)
     End Function
 
