@@ -266,10 +266,10 @@ Partial Public Class AppClass1
     
 Dim user As String
   Dim pwd As String
-  ' Both values are trimmed before validation. SetAuthCookie with True makes the cookie persistent
-  ' across browser sessions.
+  ' The user ID is trimmed before validation; the password is taken as typed, as the account was
+  ' created with it. SetAuthCookie with True makes the cookie persistent across browser sessions.
   user = txtUserID.Text.Trim()
-  pwd = txtPassword.Text.Trim()
+  pwd = txtPassword.Text
 
   If Membership.ValidateUser(user, pwd) Then
     FormsAuthentication.SetAuthCookie(user, True)
@@ -289,6 +289,12 @@ Button8.Enabled = True
 Button8_RefreshNow.update 
   End If
         Catch ex As Exception
+            Label4.Text = "There was an unknown error; you could not be signed in. Please try again later."
+            Label4_RefreshNow.update
+            Button6.Enabled = True
+            Button6_RefreshNow.update
+            Button8.Enabled = True
+            Button8_RefreshNow.update
         End Try
     End Sub
     '------------------------------------------------------------------
@@ -344,13 +350,19 @@ Select Case status
 End Select 
 Label14_RefreshNow.update
 End If
-' The buttons are enabled again after every check or creation attempt that ends without an
-' exception, including the validation failures above.
+' The buttons are enabled again after every check or creation attempt, including the validation
+' failures above, and by the Catch below when an attempt throws.
 Button1.Enabled = True 
 Button1_RefreshNow.update
 Button2.Enabled = True 
 Button2_RefreshNow.update
         Catch ex As Exception
+            Label14.Text = "There was an unknown error; user account could not be created. Please try again later."
+            Label14_RefreshNow.update
+            Button1.Enabled = True
+            Button1_RefreshNow.update
+            Button2.Enabled = True
+            Button2_RefreshNow.update
         End Try
     End Sub
     '------------------------------------------------------------------

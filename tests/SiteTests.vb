@@ -80,9 +80,9 @@ Public Class SiteTests
     End Function
 
     ' Creates an account with a user ID new to this run, which signs it in, and gives the user ID.
-    Private Async Function NewAccount() As Task(Of String)
+    Private Async Function NewAccount(Optional password As String = "Secret!1") As Task(Of String)
         Dim user = "u" & Guid.NewGuid().ToString("N").Substring(0, 10)
-        Await FillAccount(user, "Secret!1")
+        Await FillAccount(user, password)
         Await Click("Button1")
         Await ExpectSignedIn(True)
         Return user
@@ -146,7 +146,7 @@ Public Class SiteTests
 
     <Fact>
     Public Async Function SignInChecksThePassword() As Task
-        Dim user = Await NewAccount()
+        Dim user = Await NewAccount(" Secret!1 ")
         Await SignOut()
         Await SignIn(user, "Wrong!1")
         Await Assertions.Expect(Find("Label4")).ToHaveTextAsync("Access denied. Please make sure you entered the correct user name and password and try again.")
@@ -164,7 +164,7 @@ Public Class SiteTests
         Assert.Equal(postsBefore, posts.Count)
         Await Click("Button8")
         Await HoldTick("Timer1")
-        Await SignIn(user, "Secret!1")
+        Await SignIn(user, " Secret!1 ")
         Await ExpectEnabled(False, "Button6", "Button8")
         Await ExpectSignedIn(True)
     End Function
