@@ -45,7 +45,7 @@ Namespace FooBasicWebLibrary
         End Sub
 
         ' Switches to form strForm: FormUnload for the form shown, FormLoad for the new one.
-        Public Shared Sub us8x62Hb08ksjdS10ru(hf As HiddenField, pg As Page, strCaption As String, strForm As String, intOption As Integer)
+        Public Shared Sub ShowForm(hf As HiddenField, pg As Page, strCaption As String, strForm As String, intOption As Integer)
             Dim library As FooBasicWebLibrary = pg.Items(GetType(FooBasicWebLibrary))
             If library IsNot Nothing Then library.SwitchForm(hf.Value, strForm)
             hf.Value = strForm
@@ -60,7 +60,7 @@ Namespace FooBasicWebLibrary
         End Sub
 
         ' Refreshes the panel with all that it holds; the panels in it are sent inside it, not apart.
-        Public Shared Sub rf8eP4b7z2jU82a(panel As UpdatePanel)
+        Public Shared Sub RefreshPanel(panel As UpdatePanel)
             panel.ChildrenAsTriggers = True
             panel.Update()
         End Sub
