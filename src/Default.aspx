@@ -9,7 +9,7 @@
 <body>
 <form id="main" runat="server">
 <asp:ScriptManager runat="server" />
-<asp:HiddenField ID="FB_HF_298848272932738" runat="server" />
+<asp:HiddenField ID="FB_HF_CurrentForm" runat="server" />
 <fb:FooBasicWebLibrary ID="FooBasicWebLibrary1" runat="server" />
 <asp:UpdatePanel ID="FooBasicParent_UpdatePanel1" runat="server" UpdateMode="Conditional" ChildrenAsTriggers="false"><ContentTemplate>
 <fb:FooBasicFormContent ID="Label1_RefreshNow" runat="server"><ContentTemplate><asp:Label ID="Label1" runat="server" /></ContentTemplate></fb:FooBasicFormContent>

@@ -1,13 +1,13 @@
 Partial Class AppClass1
 
     '''<summary>
-    '''FB_HF_298848272932738 control.
+    '''FB_HF_CurrentForm control.
     '''</summary>
     '''<remarks>
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Public WithEvents FB_HF_298848272932738 As Global.System.Web.UI.WebControls.HiddenField
+    Public WithEvents FB_HF_CurrentForm As Global.System.Web.UI.WebControls.HiddenField
 
     '''<summary>
     '''FooBasicWebLibrary1 control.

@@ -21,8 +21,8 @@ Partial Public Class AppClass1
             ' The hidden field carries the current form name across postbacks, so it is seeded
             ' with "form1" only once, on the first request, and the client script is told the same
             ' name.
-            If FB_HF_298848272932738.Value = "" Then
-                 FB_HF_298848272932738.Value = "form1"
+            If FB_HF_CurrentForm.Value = "" Then
+                 FB_HF_CurrentForm.Value = "form1"
                  ScriptManager.RegisterClientScriptBlock(Page, Page.GetType(), "FooBasic00001s", "SetLastForm('form1');", True)
             End If
                ' A request carrying an id_sess query value skips FormLoad here, so the sign-in
@@ -53,7 +53,7 @@ Partial Public Class AppClass1
             Call UpdateSigninStatus(False)
             Exit Sub
         End If
-            FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_298848272932738,Page,"Welcome!","form2",0)
+            FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_CurrentForm,Page,"Welcome!","form2",0)
         Catch ex As Exception
         End Try
     End Sub
@@ -82,7 +82,7 @@ Partial Public Class AppClass1
             Session.Clear()
             Session.Abandon()
             FormsAuthentication.SignOut()
-            FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_298848272932738,Page,"Form1","form1",0)
+            FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_CurrentForm,Page,"Form1","form1",0)
             Call UpdateSigninStatus(False)
             Response.Redirect("default.aspx")
         Catch ex As Exception
@@ -138,7 +138,7 @@ Partial Public Class AppClass1
     '------------------------------------------------------------------
     Protected Sub button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
         Try
-            FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_298848272932738,Page,"Form1","form1",0)
+            FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_CurrentForm,Page,"Form1","form1",0)
         Catch ex As Exception
         End Try
     End Sub
@@ -206,9 +206,9 @@ Partial Public Class AppClass1
                       MyMsg("You must login first before accessing this area.")'UI_code_v1.xml
                       Exit Sub
                    End If
-                   FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_298848272932738,Page,"Welcome!","form2",0)
+                   FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_CurrentForm,Page,"Welcome!","form2",0)
                ElseIf (StrMenu) = "noauthentication" Then
-                   FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_298848272932738,Page,"No Authenication Required","form3",0)
+                   FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_CurrentForm,Page,"No Authenication Required","form3",0)
                End If
         Catch ex As Exception
         End Try
@@ -333,7 +333,7 @@ Select Case status
                 Call UpdateSigninStatus(True) 
         FormsAuthentication.SetAuthCookie(user, True)
         response.redirect("default.aspx")
-        FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_298848272932738,Page,"Welcome!","form2",0)
+        FooBasicWebLibrary.FooBasicWebLibrary.ShowForm(FB_HF_CurrentForm,Page,"Welcome!","form2",0)
         FooBasicWebLibrary.FooBasicWebLibrary.BrowserScrollDisable(Page,False)'UI_code_v1.xml
     Case MembershipCreateStatus.DuplicateUserName 
         Label14.Text = "A user with the user ID you entered already exists. Please try a different ID." 

@@ -198,7 +198,7 @@ Public Class SiteTests
         Await NewAccount()
         Await Click("btnMemberArea")
         Await ExpectForm("form2", "Welcome!")
-        Await Assertions.Expect(Find("FB_HF_298848272932738")).ToHaveValueAsync("form2")
+        Await Assertions.Expect(Find("FB_HF_CurrentForm")).ToHaveValueAsync("form2")
     End Function
 
     <Fact>
